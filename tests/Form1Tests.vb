@@ -1,17 +1,13 @@
 Public Class Form1Tests
 
-    Private Shared Function ScreenPixel(form As Form, x As Integer, y As Integer) As Color
-        Using bmp As New Bitmap(1, 1), gr As Graphics = Graphics.FromImage(bmp)
-            gr.CopyFromScreen(form.PointToScreen(New Point(x, y)), Point.Empty, New Size(1, 1))
-            Return bmp.GetPixel(0, 0)
-        End Using
-    End Function
-
     ' True when a pixel of the given colour lies in column x between y0 and y1 of the client area.
     Private Shared Function ColumnHas(form As Form, x As Integer, y0 As Integer, y1 As Integer, c As Color) As Boolean
-        For y As Integer = y0 To y1
-            If ScreenPixel(form, x, y).ToArgb() = c.ToArgb() Then Return True
-        Next
+        Using bmp As New Bitmap(1, y1 - y0 + 1), gr As Graphics = Graphics.FromImage(bmp)
+            gr.CopyFromScreen(form.PointToScreen(New Point(x, y0)), Point.Empty, bmp.Size)
+            For y As Integer = 0 To bmp.Height - 1
+                If bmp.GetPixel(0, y).ToArgb() = c.ToArgb() Then Return True
+            Next
+        End Using
         Return False
     End Function
 
