@@ -1,14 +1,15 @@
 Public Class Form1Tests
 
-    ' True when a pixel of the given colour lies in column x between y0 and y1 of the client area.
-    Private Shared Function ColumnHas(form As Form, x As Integer, y0 As Integer, y1 As Integer, c As Color) As Boolean
+    ' The colours, as ARGB, found in column x between y0 and y1 of the client area.
+    Private Shared Function ColumnColors(form As Form, x As Integer, y0 As Integer, y1 As Integer) As HashSet(Of Integer)
+        Dim found As New HashSet(Of Integer)
         Using bmp As New Bitmap(1, y1 - y0 + 1), gr As Graphics = Graphics.FromImage(bmp)
             gr.CopyFromScreen(form.PointToScreen(New Point(x, y0)), Point.Empty, bmp.Size)
             For y As Integer = 0 To bmp.Height - 1
-                If bmp.GetPixel(0, y).ToArgb() = c.ToArgb() Then Return True
+                found.Add(bmp.GetPixel(0, y).ToArgb())
             Next
         End Using
-        Return False
+        Return found
     End Function
 
     <Fact>
@@ -48,9 +49,10 @@ Public Class Form1Tests
             Assert.Equal("2.5", form.Controls("ZetaValue").Text)
             ' Equilibrium is 2.98 m (298 px), the run starts 1 m below it, and one period spans 600 px.
             ' The undamped curve swings to the top at half a period; the damped one has settled by 5/6.
-            Assert.True(ColumnHas(form, 380, 196, 201, Color.Red), "undamped curve at its top")
-            Assert.True(ColumnHas(form, 580, 296, 301, Color.SeaGreen), "damped curve at rest")
-            Assert.False(ColumnHas(form, 580, 296, 301, Color.Red), "undamped curve not at rest")
+            Assert.Contains(Color.Red.ToArgb(), ColumnColors(form, 380, 196, 201))
+            Dim restColumn = ColumnColors(form, 580, 296, 301)
+            Assert.Contains(Color.SeaGreen.ToArgb(), restColumn)
+            Assert.DoesNotContain(Color.Red.ToArgb(), restColumn)
         End Using
     End Sub
 
