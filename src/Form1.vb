@@ -132,6 +132,7 @@ Public Class Form1
                 KAZU += 1
             End While
         Next KP
+        GR.Dispose()
     End Sub
 
     '=====================================
@@ -240,6 +241,9 @@ Public Class Form1
         If s >= 1 Then
             GRAPHICS1.FillEllipse(Forcolor, X - 15, YPos, 10, 10)
         End If
+        Pen1.Dispose()
+        Forcolor.Dispose()
+        GRAPHICS1.Dispose()
     End Sub
 
     '時間〜変位のグラフに点を打つ
@@ -255,6 +259,9 @@ Public Class Form1
             Case 6                 '有抵抗
                 GRAPHICS.FillRectangle(Brush2x, 80 + CInt(t * tk), CInt((L + y) * kanzan), 2, 2)
         End Select
+        Brush1x.Dispose()
+        Brush2x.Dispose()
+        GRAPHICS.Dispose()
     End Sub
 
     Private Sub EndButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EndButton.Click
