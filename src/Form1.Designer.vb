@@ -21,7 +21,7 @@ Partial Class Form1
         Me.MassNumericUpDown = New System.Windows.Forms.NumericUpDown
         Me.StartButton = New System.Windows.Forms.Button
         Me.EndButton = New System.Windows.Forms.Button
-        Me.ＳｐｒｉｎｇConstLabel = New System.Windows.Forms.Label
+        Me.SpringConstLabel = New System.Windows.Forms.Label
         Me.SpringConstNumericUpDown = New System.Windows.Forms.NumericUpDown
         Me.OmegaLabel = New System.Windows.Forms.Label
         Me.Omega = New System.Windows.Forms.Label
@@ -82,14 +82,14 @@ Partial Class Form1
         Me.EndButton.TabIndex = 3
         Me.EndButton.Text = "終了"
         '
-        'ＳｐｒｉｎｇConstLabel
+        'SpringConstLabel
         '
-        Me.ＳｐｒｉｎｇConstLabel.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.ＳｐｒｉｎｇConstLabel.Location = New System.Drawing.Point(304, 8)
-        Me.ＳｐｒｉｎｇConstLabel.Name = "ＳｐｒｉｎｇConstLabel"
-        Me.ＳｐｒｉｎｇConstLabel.Size = New System.Drawing.Size(96, 32)
-        Me.ＳｐｒｉｎｇConstLabel.TabIndex = 4
-        Me.ＳｐｒｉｎｇConstLabel.Text = "ばね定数ｋ＝"
+        Me.SpringConstLabel.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.SpringConstLabel.Location = New System.Drawing.Point(304, 8)
+        Me.SpringConstLabel.Name = "SpringConstLabel"
+        Me.SpringConstLabel.Size = New System.Drawing.Size(96, 32)
+        Me.SpringConstLabel.TabIndex = 4
+        Me.SpringConstLabel.Text = "ばね定数ｋ＝"
         '
         'SpringConstNumericUpDown
         '
@@ -203,7 +203,7 @@ Partial Class Form1
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.SystemColors.Window
         Me.ClientSize = New System.Drawing.Size(728, 478)
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.PictureBox1, Me.NTNumericUpDown, Me.NTLabel, Me.ZetaValue, Me.zetaLabel, Me.MyuNumericUpDown, Me.myuLabel, Me.Omega, Me.OmegaLabel, Me.SpringConstNumericUpDown, Me.ＳｐｒｉｎｇConstLabel, Me.EndButton, Me.StartButton, Me.MassNumericUpDown, Me.MassLabel})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.PictureBox1, Me.NTNumericUpDown, Me.NTLabel, Me.ZetaValue, Me.zetaLabel, Me.MyuNumericUpDown, Me.myuLabel, Me.Omega, Me.OmegaLabel, Me.SpringConstNumericUpDown, Me.SpringConstLabel, Me.EndButton, Me.StartButton, Me.MassNumericUpDown, Me.MassLabel})
         Me.Name = "Form1"
         Me.Text = "Form1"
         CType(Me.MassNumericUpDown, System.ComponentModel.ISupportInitialize).EndInit()
@@ -218,7 +218,7 @@ Partial Class Form1
     Friend WithEvents StartButton As System.Windows.Forms.Button
     Friend WithEvents EndButton As System.Windows.Forms.Button
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents ＳｐｒｉｎｇConstLabel As System.Windows.Forms.Label
+    Friend WithEvents SpringConstLabel As System.Windows.Forms.Label
     Friend WithEvents SpringConstNumericUpDown As System.Windows.Forms.NumericUpDown
     Friend WithEvents OmegaLabel As System.Windows.Forms.Label
     Friend WithEvents NTNumericUpDown As System.Windows.Forms.NumericUpDown
