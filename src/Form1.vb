@@ -24,7 +24,7 @@ Public Class Form1
     '  開始ボタンのコールバックルーチン：スタート
     '-------------------------------------
     Private Sub StartButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartButton.Click
-        Dim I, M, K As Double
+        Dim L, M, K As Double
         Dim GR As System.Drawing.Graphics
         GR = CreateGraphics()
 
@@ -37,8 +37,8 @@ Public Class Form1
         M = Val(MassNumericUpDown.Text)                 'おもりの質量
         K = Val(SpringConstNumericUpDown.Text)          'ばね定数
         ' Equilibrium depth is the natural length plus the static stretch mg/k. Example:
-        ' 0.01*9.8/0.1=0.98, so I=2.98 m, drawn at 298 px.
-        I = Y0 + M * G / K                              '天井〜静止時のおもりの中心
+        ' 0.01*9.8/0.1=0.98, so L=2.98 m, drawn at 298 px.
+        L = Y0 + M * G / K                              '天井〜静止時のおもりの中心
 
         '--- 角振動数の計算
         Dim ω0 As Double        '角振動数
@@ -75,10 +75,10 @@ Public Class Form1
         ' drawn.
         Refresh()
         GR.DrawLine(System.Drawing.Pens.DeepPink, 70, CSng(Y0 * YLIM), 80, CSng(Y0 * YLIM)) '原点
-        GR.DrawLine(System.Drawing.Pens.DeepPink, 70, CSng(I * YLIM), 80, CSng(I * YLIM))    '静止位置
+        GR.DrawLine(System.Drawing.Pens.DeepPink, 70, CSng(L * YLIM), 80, CSng(L * YLIM))    '静止位置
         ' Spans ±1.1 m around equilibrium, so the 1 m starting amplitude fits.
-        GR.DrawLine(System.Drawing.Pens.Blue, 80, CSng((I - V * 1.1) * YLIM), 80, CSng((I + V * 1.1) * YLIM)) '縦軸
-        GR.DrawLine(System.Drawing.Pens.Blue, 80, CSng((I) * YLIM), 680, CSng(I * YLIM))     '横軸（Y=0）
+        GR.DrawLine(System.Drawing.Pens.Blue, 80, CSng((L - V * 1.1) * YLIM), 80, CSng((L + V * 1.1) * YLIM)) '縦軸
+        GR.DrawLine(System.Drawing.Pens.Blue, 80, CSng(L * YLIM), 680, CSng(L * YLIM))     '横軸（Y=0）
 
         Dim KP As Integer               '場合わけ用
         ' 0 is the unloaded spring, 1 stretches it to equilibrium, 2 holds it there, 3 pulls it
@@ -93,14 +93,14 @@ Public Class Form1
                 Select Case KP
                     Case 0
                     Case 1
-                        VV = KAZU * (I - Y0) / 100
+                        VV = KAZU * (L - Y0) / 100
                     Case 2
                     Case 3
                         VV = KAZU / 100
                     Case 4
                 End Select
 
-                Call Spring(Y0, I, LL, YLIM, KP, VV)     'ばねの絵を書く
+                Call Spring(Y0, L, LL, YLIM, KP, VV)     'ばねの絵を書く
             Next KAZU
         Next KP
 
@@ -126,8 +126,8 @@ Public Class Form1
 
                 ' With dt=0.0002, a frame is drawn every 0.004 s of simulated time.
                 If KAZU Mod 20 = 0 Then                '20ステップごとに描画
-                    Call Spring(Y0, I, LL, YLIM, KP, VV)    'ばねの絵を書く
-                    Call Graph(YLIM, KP, myuNow, I, VV, t, MAGY)   '時間〜変位のグラフ
+                    Call Spring(Y0, L, LL, YLIM, KP, VV)    'ばねの絵を書く
+                    Call Graph(YLIM, KP, myuNow, L, VV, t, MAGY)   '時間〜変位のグラフ
                 End If
                 KAZU += 1
             End While
